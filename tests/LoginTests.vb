@@ -106,6 +106,7 @@ Public Class LoginTests
                   End Sub)
         Assert.False(sLoginOk)
     End Sub
+
     <Fact>
     Public Sub SaveRemembersTheLogonUntilUntickedOrTurnedOff()
         ShowLogin(Sub(f)
