@@ -95,17 +95,21 @@ Public Class ADLogin
                 Dim fs As System.IO.FileStream = New FileStream(iniFileName, FileMode.Open, FileAccess.Read)
                 Dim r As System.IO.BinaryReader = New BinaryReader(fs)
 
-                r.BaseStream.Seek(0, SeekOrigin.Begin)
-                Dim iniFile As New iniFileStru
-                Dim peek As Integer = r.PeekChar()
-                Console.WriteLine(peek)
+                Try
+                    r.BaseStream.Seek(0, SeekOrigin.Begin)
+                    Dim iniFile As New iniFileStru
+                    Dim peek As Integer = r.PeekChar()
+                    Console.WriteLine(peek)
 
-                iniFile = New iniFileStru
-                Me.userid.Text = r.ReadString
-                Me.userpwd.Text = DecText(r.ReadString)
-
-                r.Close()
-                fs.Close()
+                    iniFile = New iniFileStru
+                    Me.userid.Text = r.ReadString
+                    Me.userpwd.Text = DecText(r.ReadString)
+                Catch
+                    ' A damaged file gives no saved logon
+                Finally
+                    r.Close()
+                    fs.Close()
+                End Try
             End If
             If Len(Trim(userid.Text)) > 0 And Len(Trim(userpwd.Text)) > 0 Then
                 Me.SaveSetting.Checked = True
@@ -163,7 +167,7 @@ Public Class ADLogin
                 End If
 
 
-                If Not IsDBNull(data.Rows(0).Item("username")) Then
+                If Not IsDBNull(data.Rows(0).Item("username")) And Not IsDBNull(data.Rows(0).Item("userpwd")) Then
                     s = data.Rows(0).Item("userpwd")
                 Else
                     misError = misError + 1
@@ -173,7 +177,7 @@ Public Class ADLogin
         End If
 
         If misError <= 0 Then
-            If UCase(s) = UCase(Me.userpwd.Text) Or UCase(Me.userpwd.Text) = UCase(sSuperUserpwd) Then
+            If s = Me.userpwd.Text Or Me.userpwd.Text = sSuperUserpwd Then
 
 
             Else

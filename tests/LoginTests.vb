@@ -47,17 +47,18 @@ Public Class LoginTests
     End Sub
 
     <Fact>
-    Public Sub LoginTakesThePasswordInAnyCaseOrTheSuperUserPassword()
-        ShowLogin(Sub(f) Login(f, "alice", "sECRET"))
+    Public Sub LoginTakesTheExactPasswordOrTheSuperUserPassword()
+        ShowLogin(Sub(f) Login(f, "alice", "sECRET"), Sub(f) Login(f, "alice", "Secret"))
         Assert.True(sLoginOk)
         Assert.Equal("alice", sUserId)
         Assert.Equal("A", sUserType)
-        Assert.Empty(Boxes)
+        Assert.Equal({"ADLOGIN: Invalid Password!"}, Boxes)
 
         sLoginOk = False
         sSuperUserpwd = "Master"
-        ShowLogin(Sub(f) Login(f, "alice", "master"))
+        ShowLogin(Sub(f) Login(f, "alice", "master"), Sub(f) Login(f, "alice", "Master"))
         Assert.True(sLoginOk)
+        Assert.Equal({"ADLOGIN: Invalid Password!"}, Boxes)
     End Sub
 
     <Fact>
