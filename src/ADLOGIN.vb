@@ -56,17 +56,15 @@ Public Class ADLogin
     End Sub
 
     Private Sub ADLogin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim _MySkin As String = ""
+        Dim sVersion As String = ""
         Dim sAssemblyName As String = Me.GetType.Assembly.GetName.Name
         sAssemblyName &= ".dll"
         If File.Exists(sComponentPath & "\" & sAssemblyName) Then
-            Dim MyvInfo As Object
-            MyvInfo = FileVersionInfo.GetVersionInfo(sComponentPath & "\" & sAssemblyName)
-            _MySkin = MyvInfo.FileVersion.ToString()
+            sVersion = FileVersionInfo.GetVersionInfo(sComponentPath & "\" & sAssemblyName).FileVersion
         End If
 
 
-        Me.Text = "Login To  @ " + DLLModule.sCompName + " Ver. " & _MySkin
+        Me.Text = "Login To  @ " + DLLModule.sCompName + " Ver. " & sVersion
         Me.ToolStripLabel1.Text = "Connection: " & DLLModule.sConnName
         PictureBox1.BackgroundImage = Nothing
         If File.Exists(DLLModule.sCompLogo) Then
