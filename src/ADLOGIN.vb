@@ -16,12 +16,11 @@ Public Class ADLogin
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
         ' if enter key pressed then treat it like a Tab key press
-        Dim intKeyPress As Integer = msg.WParam.ToInt32()
-        Dim eKey As Keys = CType(intKeyPress, Keys)
+        Dim eKey As Keys = CType(msg.WParam.ToInt32(), Keys)
 
         Select Case eKey
             Case Keys.Enter
-                Dim mControlName As String = Me.ActiveControl.GetType().Name.Trim.ToString.ToUpper
+                Dim mControlName As String = Me.ActiveControl.GetType().Name.ToUpper
                 Select Case mControlName
                     Case "TextBox".ToUpper
                         SendKeys.Send("{tab}")
@@ -136,16 +135,16 @@ Public Class ADLogin
         Dim s As String
         misError = 0
 
-        If misError <= 0 And Me.userid.Text.ToString.Trim.Length = 0 Then
+        If misError <= 0 And Me.userid.Text.Trim.Length = 0 Then
             misError = misError + 1
             mErrMessage = "Must Enter Valid User ID"
-            MsgBox(mErrMessage, MsgBoxStyle.Exclamation, Me.Text.ToString)
+            MsgBox(mErrMessage, MsgBoxStyle.Exclamation, Me.Text)
         End If
 
-        If misError <= 0 And Me.userpwd.Text.ToString.Trim.Length = 0 Then
+        If misError <= 0 And Me.userpwd.Text.Trim.Length = 0 Then
             misError = misError + 1
             mErrMessage = "Must Enter Valid Password"
-            MsgBox(mErrMessage, MsgBoxStyle.Exclamation, Me.Text.ToString)
+            MsgBox(mErrMessage, MsgBoxStyle.Exclamation, Me.Text)
         End If
         s = ""
         If misError <= 0 Then
