@@ -94,11 +94,9 @@ Public Class ADLogin
 
                 Try
                     r.BaseStream.Seek(0, SeekOrigin.Begin)
-                    Dim iniFile As New iniFileStru
                     Dim peek As Integer = r.PeekChar()
                     Console.WriteLine(peek)
 
-                    iniFile = New iniFileStru
                     Me.userid.Text = r.ReadString
                     Me.userpwd.Text = DecText(r.ReadString)
                 Catch
