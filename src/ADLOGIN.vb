@@ -130,7 +130,7 @@ Public Class ADLogin
 
     Private Sub BtnConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConnect.Click
         Dim data As DataTable
-        Dim s As String
+        Dim sStoredPwd As String
         misError = 0
 
         If misError <= 0 And Me.userid.Text.Trim.Length = 0 Then
@@ -144,7 +144,7 @@ Public Class ADLogin
             mErrMessage = "Must Enter Valid Password"
             MsgBox(mErrMessage, MsgBoxStyle.Exclamation, Me.Text)
         End If
-        s = ""
+        sStoredPwd = ""
         If misError <= 0 Then
             DLLModule.sUserType = "O"
             mQuery = "Select *" & _
@@ -163,7 +163,7 @@ Public Class ADLogin
 
 
                 If Not IsDBNull(data.Rows(0).Item("username")) And Not IsDBNull(data.Rows(0).Item("userpwd")) Then
-                    s = data.Rows(0).Item("userpwd")
+                    sStoredPwd = data.Rows(0).Item("userpwd")
                 Else
                     misError = misError + 1
                     MsgBox("Invalid User Id!")
@@ -172,7 +172,7 @@ Public Class ADLogin
         End If
 
         If misError <= 0 Then
-            If s = Me.userpwd.Text Or Me.userpwd.Text = sSuperUserpwd Then
+            If sStoredPwd = Me.userpwd.Text Or Me.userpwd.Text = sSuperUserpwd Then
 
 
             Else
