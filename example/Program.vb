@@ -13,8 +13,9 @@ Module Program
         Directory.CreateDirectory(Path.Combine(Application.StartupPath, "logs"))
         ADLOGIN.DLLModule.Slogin_savepwd = 1
 
-        Dim login As New ADLOGIN.ADLogin
-        login.ShowDialog()
+        Using login As New ADLOGIN.ADLogin
+            login.ShowDialog()
+        End Using
 
         If ADLOGIN.DLLModule.sLoginOk Then
             Console.WriteLine("Logged in as " & ADLOGIN.DLLModule.sUserId & ", user type " & ADLOGIN.DLLModule.sUserType)
